@@ -262,6 +262,47 @@ Module SC_CTCSS
     End Sub
 
     ''' <summary>
+    ''' This builds the program's tone table: off at 0, 42 CTCSS tones at 1..42, 85 DCS-N codes at
+    ''' 43..127 and the same 85 as DCS-I at 128..212 (ToneN), with the bytes of CTC_D0D1_2, names read
+    ''' from those bytes in the hex-digit form of CTCSS_str_D0D1 and the CTCVV reverse table, then
+    ''' fills the boxes.
+    ''' </summary>
+    Public Sub CTCSS_INIT3()
+        Dim s As String
+        CTC_D0D1_2()
+        CTCD0(0) = 255
+        CTCD1(0) = 255
+        CTCIndex(0) = LS(1431, LSp)
+        For k0 As Integer = 0 To 65534
+            CTCVV(k0) = -1
+        Next
+        CTCVV(65535) = 0
+        CTCVV(0) = 0
+
+        For k0 As Integer = 1 To ToneN
+            ' &H06 &H70 gives "0670", so "67.0"; &H80 &H23 gives "8023", so "D023N"; &HC7 &H54 "D754I".
+            s = Hex(CTCD1(k0) * 256 + CTCD0(k0)).PadLeft(4, "0"c)
+            Select Case CTCD1(k0)
+                Case Is >= &HC0
+                    CTCIndex(k0) = "D" + Mid(s, 2) + "I"
+                Case Is >= &H80
+                    CTCIndex(k0) = "D" + Mid(s, 2) + "N"
+                Case Else
+                    CTCIndex(k0) = Val(Left(s, 3)) & "." & Right(s, 1)
+            End Select
+            CTCVV(CTCD1(k0) * 256 + CTCD0(k0)) = k0
+        Next
+
+        For Each CB As ComboBox In {AFCH.CTCDCS, AFCHedit.CBdecode, AFCHedit.CBencode, AFCHbatch.CBdecode, AFCHbatch.CBencode,
+                                    AFoptional.ComboBox15, AFoptional.ComboBox16, AFoptional.ComboBox38, AFoptional.ComboBox37}
+            CB.Items.Clear()
+            For k3 As Integer = 0 To ToneN
+                CB.Items.Add(CTCIndex(k3))
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
     ''' This writes the 105 DCS names into DD twice: "D&lt;code&gt;N" at P..P+104 and
     ''' "D&lt;code&gt;I" at P+105..P+209, so DD must hold index P+209. It starts at P itself, not
     ''' P+1 as DCS_init0 does, and it leaves DCSnn unchanged.

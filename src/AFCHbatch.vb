@@ -1,0 +1,3 @@
+Public Class AFCHbatch
+
+End Class

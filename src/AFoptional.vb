@@ -1,0 +1,3 @@
+Public Class AFoptional
+
+End Class
