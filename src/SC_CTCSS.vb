@@ -269,6 +269,7 @@ Module SC_CTCSS
     ''' </summary>
     Public Sub CTCSS_INIT3()
         Dim s As String
+        Dim Vv As Integer
         CTC_D0D1_2()
         CTCD0(0) = 255
         CTCD1(0) = 255
@@ -281,7 +282,8 @@ Module SC_CTCSS
 
         For k0 As Integer = 1 To ToneN
             ' &H06 &H70 gives "0670", so "67.0"; &H80 &H23 gives "8023", so "D023N"; &HC7 &H54 "D754I".
-            s = Hex(CTCD1(k0) * 256 + CTCD0(k0)).PadLeft(4, "0"c)
+            Vv = CTCD1(k0) * 256 + CTCD0(k0)
+            s = Hex(Vv).PadLeft(4, "0"c)
             Select Case CTCD1(k0)
                 Case Is >= &HC0
                     CTCIndex(k0) = "D" + Mid(s, 2) + "I"
@@ -290,7 +292,7 @@ Module SC_CTCSS
                 Case Else
                     CTCIndex(k0) = Val(Left(s, 3)) & "." & Right(s, 1)
             End Select
-            CTCVV(CTCD1(k0) * 256 + CTCD0(k0)) = k0
+            CTCVV(Vv) = k0
         Next
 
         For Each CB As ComboBox In {AFCH.CTCDCS, AFCHedit.CBdecode, AFCHedit.CBencode, AFCHbatch.CBdecode, AFCHbatch.CBencode,

@@ -22,6 +22,7 @@ Public Class ChannelTests
                    F_OpenFile.WD(4, 5) = &H35 : F_OpenFile.WD(5, 5) = &H20
                    F_OpenFile.WD(6, 5) = &H54 : F_OpenFile.WD(7, 5) = &HC7
                    UI.Forms.AFCH.Close()
+                   UI.Forms.AFCH.MdiParent = UI.Forms.A
                    UI.Forms.AFCH.Show()
                    Dim G As DataGridView = UI.Forms.AFCH.DGV
                    Assert.Equal(16, G.Rows.Count)
