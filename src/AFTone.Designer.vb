@@ -284,6 +284,7 @@ Partial Class AFTone
         Me.DCSI6.Name = "DCSI6"
         Me.DCSI6.Size = New System.Drawing.Size(75, 324)
         Me.DCSI6.TabIndex = 7
+        Me.DCSI6.Visible = False
         '
         'ToneFF3
         '

@@ -277,6 +277,7 @@ Public Class AFTone
             Case 3
                 DGV3.Items(A_dim.ToneRI) = SC_CTCSS.CTCIndex(IP1)
                 If CodeSync.Checked Then AFCH.DGV(4, A_dim.ToneRI).Value = SC_CTCSS.CTCIndex(IP1)
+                If CodeSync.Checked Then DGV4.Items(A_dim.ToneRI) = SC_CTCSS.CTCIndex(IP1)
             Case 4
                 DGV4.Items(A_dim.ToneRI) = SC_CTCSS.CTCIndex(IP1)
             Case Else
@@ -313,10 +314,10 @@ Public Class AFTone
         If A_dim.Forminit Then Exit Sub
         If DGV3.SelectedIndex > -1 Then
             AFCH.DGV.CurrentCell = AFCH.DGV(0, DGV3.SelectedIndex)
+            TabTone.Enabled = True
+            Tone_setup(3, DGV3.SelectedIndex)
+            CHlist.SelectedIndex = DGV3.SelectedIndex
         End If
-        TabTone.Enabled = True
-        Tone_setup(3, DGV3.SelectedIndex)
-        CHlist.SelectedIndex = DGV3.SelectedIndex
     End Sub
 
     Private Sub DGV3_GotFocus(sender As Object, e As EventArgs) Handles DGV3.GotFocus

@@ -138,6 +138,8 @@ Public Class ToneTests
                    Assert.Equal(7, T.CHlist.SelectedIndex)
                    T.CHlist.SelectedIndex = 2
                    Assert.Equal(7, T.CHlist.SelectedIndex)
+                   ' Focusing the encode list clears the decode list, and the channel stays the chosen one.
+                   UI.Raise(T.DGV4, "OnGotFocus", EventArgs.Empty)
                    T.CTC1.SelectedIndex = 1
                    Assert.Equal(&H693, Pair(4, 17))
                    Assert.Equal("69.3", UI.Forms.AFCH.DGV(3, 7).Value)
