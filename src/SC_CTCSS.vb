@@ -190,7 +190,7 @@ Module SC_CTCSS
             xmf = Math.Round(xnf / 10, 1)
             ' Whole values come out with no decimal part here, e.g. 1000 tenths gives "100". The
             ' next line appends ".0" so that every tone name shows one decimal.
-            CTCIndex(k0) = String.Format(xmf, "0.0")
+            CTCIndex(k0) = xmf.ToString(Globalization.CultureInfo.InvariantCulture)
             If InStr(CTCIndex(k0), ".") = 0 Then CTCIndex(k0) += ".0"
             ' This is a binary split of the tenths value: 670 gives low 670 Mod 256 = 158 (&H9E)
             ' and high 670 \ 256 = 2. It is not the hex-digit form that CTCSS_str_D0D1 writes,
@@ -1333,75 +1333,76 @@ Module SC_CTCSS
         CTCVV(&H8627) = 141
         CTCVV(&H8631) = 142
         CTCVV(&H8632) = 143
-        CTCVV(&H8654) = 144
-        CTCVV(&H8662) = 145
-        CTCVV(&H8664) = 146
-        CTCVV(&H8703) = 147
-        CTCVV(&H8712) = 148
-        CTCVV(&H8723) = 149
-        CTCVV(&H8731) = 150
-        CTCVV(&H8732) = 151
-        CTCVV(&H8734) = 152
-        CTCVV(&H8743) = 153
-        CTCVV(&H8754) = 154
-        CTCVV(&HC023) = 155
-        CTCVV(&HC025) = 156
-        CTCVV(&HC026) = 157
-        CTCVV(&HC031) = 158
-        CTCVV(&HC032) = 159
-        CTCVV(&HC036) = 160
-        CTCVV(&HC043) = 161
-        CTCVV(&HC047) = 162
-        CTCVV(&HC051) = 163
-        CTCVV(&HC053) = 164
-        CTCVV(&HC054) = 165
-        CTCVV(&HC065) = 166
-        CTCVV(&HC071) = 167
-        CTCVV(&HC072) = 168
-        CTCVV(&HC073) = 169
-        CTCVV(&HC074) = 170
-        CTCVV(&HC114) = 171
-        CTCVV(&HC115) = 172
-        CTCVV(&HC116) = 173
-        CTCVV(&HC122) = 174
-        CTCVV(&HC125) = 175
-        CTCVV(&HC131) = 176
-        CTCVV(&HC132) = 177
-        CTCVV(&HC134) = 178
-        CTCVV(&HC143) = 179
-        CTCVV(&HC145) = 180
-        CTCVV(&HC152) = 181
-        CTCVV(&HC155) = 182
-        CTCVV(&HC156) = 183
-        CTCVV(&HC162) = 184
-        CTCVV(&HC165) = 185
-        CTCVV(&HC172) = 186
-        CTCVV(&HC174) = 187
-        CTCVV(&HC205) = 188
-        CTCVV(&HC212) = 189
-        CTCVV(&HC223) = 190
-        CTCVV(&HC225) = 191
-        CTCVV(&HC226) = 192
-        CTCVV(&HC243) = 193
-        CTCVV(&HC244) = 194
-        CTCVV(&HC245) = 195
-        CTCVV(&HC246) = 196
-        CTCVV(&HC251) = 197
-        CTCVV(&HC252) = 198
-        CTCVV(&HC255) = 199
-        CTCVV(&HC261) = 200
-        CTCVV(&HC263) = 201
-        CTCVV(&HC265) = 202
-        CTCVV(&HC266) = 203
-        CTCVV(&HC271) = 204
-        CTCVV(&HC274) = 205
-        CTCVV(&HC306) = 206
-        CTCVV(&HC311) = 207
-        CTCVV(&HC315) = 208
-        CTCVV(&HC325) = 209
-        CTCVV(&HC331) = 210
-        CTCVV(&HC332) = 211
-        CTCVV(&HC343) = 212
+        CTCVV(&H8645) = 144
+        CTCVV(&H8654) = 145
+        CTCVV(&H8662) = 146
+        CTCVV(&H8664) = 147
+        CTCVV(&H8703) = 148
+        CTCVV(&H8712) = 149
+        CTCVV(&H8723) = 150
+        CTCVV(&H8731) = 151
+        CTCVV(&H8732) = 152
+        CTCVV(&H8734) = 153
+        CTCVV(&H8743) = 154
+        CTCVV(&H8754) = 155
+        CTCVV(&HC023) = 156
+        CTCVV(&HC025) = 157
+        CTCVV(&HC026) = 158
+        CTCVV(&HC031) = 159
+        CTCVV(&HC032) = 160
+        CTCVV(&HC036) = 161
+        CTCVV(&HC043) = 162
+        CTCVV(&HC047) = 163
+        CTCVV(&HC051) = 164
+        CTCVV(&HC053) = 165
+        CTCVV(&HC054) = 166
+        CTCVV(&HC065) = 167
+        CTCVV(&HC071) = 168
+        CTCVV(&HC072) = 169
+        CTCVV(&HC073) = 170
+        CTCVV(&HC074) = 171
+        CTCVV(&HC114) = 172
+        CTCVV(&HC115) = 173
+        CTCVV(&HC116) = 174
+        CTCVV(&HC122) = 175
+        CTCVV(&HC125) = 176
+        CTCVV(&HC131) = 177
+        CTCVV(&HC132) = 178
+        CTCVV(&HC134) = 179
+        CTCVV(&HC143) = 180
+        CTCVV(&HC145) = 181
+        CTCVV(&HC152) = 182
+        CTCVV(&HC155) = 183
+        CTCVV(&HC156) = 184
+        CTCVV(&HC162) = 185
+        CTCVV(&HC165) = 186
+        CTCVV(&HC172) = 187
+        CTCVV(&HC174) = 188
+        CTCVV(&HC205) = 189
+        CTCVV(&HC212) = 190
+        CTCVV(&HC223) = 191
+        CTCVV(&HC225) = 192
+        CTCVV(&HC226) = 193
+        CTCVV(&HC243) = 194
+        CTCVV(&HC244) = 195
+        CTCVV(&HC245) = 196
+        CTCVV(&HC246) = 197
+        CTCVV(&HC251) = 198
+        CTCVV(&HC252) = 199
+        CTCVV(&HC255) = 200
+        CTCVV(&HC261) = 201
+        CTCVV(&HC263) = 202
+        CTCVV(&HC265) = 203
+        CTCVV(&HC266) = 204
+        CTCVV(&HC271) = 205
+        CTCVV(&HC274) = 206
+        CTCVV(&HC306) = 207
+        CTCVV(&HC311) = 208
+        CTCVV(&HC315) = 209
+        CTCVV(&HC325) = 210
+        CTCVV(&HC331) = 211
+        CTCVV(&HC332) = 212
+        CTCVV(&HC343) = 213
 
     End Sub
     Public Sub CTCVV_index_load()
@@ -1500,7 +1501,7 @@ Module SC_CTCSS
 
         ' The CTCVV fill runs inside the same Try as the file output. If the file cannot be
         ' created, nothing is filled and CTCVV stays -1 from 0 to 65534. An error partway through
-        ' leaves the table partly filled.
+        ' leaves the table partly filled. Either error goes on to the caller.
         Try
             SW1 = New System.IO.StreamWriter("D:\CTCSSV1.TXT")
             For k0 As Integer = 0 To ToneN
@@ -1512,7 +1513,7 @@ Module SC_CTCSS
             Next
             SW1.Close()
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub

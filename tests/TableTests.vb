@@ -43,6 +43,10 @@ Public Class TableTests
                    SC_CTCSS.CTCVV_index_load_2()
                    Assert.Equal(1, SC_CTCSS.CTCVV(&H670))
                    Assert.Equal(51, SC_CTCSS.CTCVV(&H8023))
+                   SC_CTCSS.CTC_D0D1()
+                   For k As Integer = 1 To 213
+                       Assert.Equal(k, SC_CTCSS.CTCVV(Pair(k)))
+                   Next
                End Sub)
     End Sub
 
@@ -68,6 +72,14 @@ Public Class TableTests
                    Assert.Equal(1, SC_CTCSS.CTCVV(&H670))
                    Assert.Equal(212, SC_CTCSS.CTCVV(&HC754))
                    Assert.Equal(-1, SC_CTCSS.CTCVV(510))
+
+                   ' A listing that cannot be written is reported to the caller.
+                   IO.Directory.CreateDirectory("D:\CTCSSV1.TXT")
+                   Try
+                       Assert.Throws(Of UnauthorizedAccessException)(Sub() SC_CTCSS.CTCVVtoindex())
+                   Finally
+                       IO.Directory.Delete("D:\CTCSSV1.TXT")
+                   End Try
                End Sub)
     End Sub
 
