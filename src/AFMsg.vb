@@ -114,7 +114,7 @@ Public Class AFMsg
 
     End Sub
 
-    Private Sub BNyes4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNReTry.Click
+    Private Sub BNReTry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNReTry.Click
         A_dim.FormMsgBoxbuttoncode = 5
         MMsgBox.MsgKey = 5
 
