@@ -20,8 +20,6 @@ Public Class AFTone
         ' The tabs stay disabled unless the current cell is in column 3 or 4, because any other
         ' column leaves early.
         TabTone.Enabled = False
-        WDC = 4
-        If A_dim.ToneCI = 4 Then WDC = 6
         Select Case A_dim.ToneCI
             Case 3
                 WDC = 4
