@@ -33,12 +33,10 @@ Module SC_CTCSS
 
         Dim xnf As Integer
         Dim k3 As Integer
-        Dim xmf As Single
-        Dim k5 As Byte
 
         ' CTCVV is not cleared here. Entries written by an earlier initialiser stay, and only the
         ' keys set below are overwritten.
-        For k0 As Integer = 1 To 50
+        For k0 As Integer = 1 To CTCSSnn
             ' CTCIndex holds text, and Option Strict Off converts it to a number: "67.0" * 10 =
             ' 670. The bytes are a plain binary split, e.g. 2541 gives low 237 and high 9. Entry 0
             ' is skipped because the loop starts at 1.
@@ -50,12 +48,12 @@ Module SC_CTCSS
 
 
         ' This loop depends on DCSnn being set already. DCS_init2 does not set it, so with DCSnn =
-        ' 0 the DCS slots get no bytes. Slot 50 + k0 stores k0, and keys 1..210 stay below the
+        ' 0 the DCS slots get no bytes. Slot CTCSSnn + k0 stores k0, and keys 1..210 stay below the
         ' lowest tone key 670.
         For k0 As Integer = 1 To DCSnn * 2
-            CTCD0(50 + k0) = k0
-            CTCD1(50 + k0) = 0
-            CTCVV(k0) = 50 + k0
+            CTCD0(CTCSSnn + k0) = k0
+            CTCD1(CTCSSnn + k0) = 0
+            CTCVV(k0) = CTCSSnn + k0
         Next
 
         ' The boxes are filled in CTCIndex order from 0, so a SelectedIndex is directly a
@@ -97,7 +95,6 @@ Module SC_CTCSS
                 .ComboBox37.Items.Add(CTCIndex(k3))
             Next
         End With
-        k5 = CTCD0(2210)
     End Sub
 
     ''' <summary>
@@ -169,7 +166,6 @@ Module SC_CTCSS
     Public Sub CTCSS_INIT()
         Dim k3, xnf As Integer
         Dim xmf As Single
-        Dim k5 As Byte
         ' N is taken before DCS_init0 below sets DCSnn, so it uses the DCSnn value on entry. With
         ' DCSnn = 105 it is 105 * 2 + 1999 = 2209, the last DCS slot, and every box gets 2210
         ' entries. With DCSnn still 0 the boxes stop at 1999 and list no DCS codes.
@@ -258,7 +254,6 @@ Module SC_CTCSS
                 .ComboBox37.Items.Add(CTCIndex(k3))
             Next
         End With
-        k5 = CTCD0(2210)
     End Sub
 
     ''' <summary>
