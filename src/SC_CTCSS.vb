@@ -1494,22 +1494,18 @@ Module SC_CTCSS
             CTCVV(k0) = -1
         Next
 
-        ' The CTCVV fill runs inside the same Try as the file output. If the file cannot be
-        ' created, nothing is filled and CTCVV stays -1 from 0 to 65534. An error partway through
-        ' leaves the table partly filled. Either error goes on to the caller.
-        Try
-            SW1 = New System.IO.StreamWriter("D:\CTCSSV1.TXT")
-            For k0 As Integer = 0 To ToneN
-                Vv = CTCD1(k0) * 256 + CTCD0(k0)
-                CTCVV(Vv) = k0
-                s1 = "CTCVV(" + Vv.ToString + ")= " + k0.ToString + "    '" + CTCIndex(k0)
-                SW1.WriteLine(s1)
-                SW1.Flush()
-            Next
-            SW1.Close()
-        Catch ex As Exception
-            Throw
-        End Try
+        ' The CTCVV fill runs in the same loop as the file output. If the file cannot be created,
+        ' nothing is filled and CTCVV stays -1 from 0 to 65534. An error partway through leaves the
+        ' table partly filled. Either error goes on to the caller.
+        SW1 = New System.IO.StreamWriter("D:\CTCSSV1.TXT")
+        For k0 As Integer = 0 To ToneN
+            Vv = CTCD1(k0) * 256 + CTCD0(k0)
+            CTCVV(Vv) = k0
+            s1 = "CTCVV(" + Vv.ToString + ")= " + k0.ToString + "    '" + CTCIndex(k0)
+            SW1.WriteLine(s1)
+            SW1.Flush()
+        Next
+        SW1.Close()
 
     End Sub
 End Module
